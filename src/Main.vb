@@ -93,6 +93,7 @@ Public Class Main
         ' This holds only the folder path; ListSave and ListChange append the BT-Radyolari file
         ' names.
         myListlFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        Directory.CreateDirectory(myListlFile + "\BT-Radyolari")
 
         BassNet.Registration("registered.user@example.com",
                            "YOUR-BASS-REGISTRATION-KEY")
@@ -807,7 +808,7 @@ Public Class Main
         Try
             Dim radyolar As JToken
 
-            Dim data As String = New WebClient().DownloadString("https://stations.example/android.php")
+            Dim data As String = New WebClient().DownloadString(My.Settings.stationsUrl)
             Dim oData As JObject = JObject.Parse(data)
 
             radyolar = oData.SelectToken("radyolar")

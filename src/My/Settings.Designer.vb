@@ -271,6 +271,15 @@ Namespace My
                 Me("visnumber") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://stations.example/android.php")>  _
+        Public ReadOnly Property stationsUrl() As String
+            Get
+                Return CType(Me("stationsUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
