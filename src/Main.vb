@@ -231,6 +231,7 @@ Public Class Main
         If radiolist = False Then
             ' Clear removes the columns as well as the items, so both are added back.
             ListViewFile.Clear()
+            selecteditem = 0
             ListViewFile.Columns.Add("Title", 100, HorizontalAlignment.Left)
             ListViewFile.Columns.Add("Artist", 100, HorizontalAlignment.Left)
         Else

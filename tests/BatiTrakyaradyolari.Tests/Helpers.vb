@@ -83,7 +83,7 @@ Public MustInherit Class MainTest
 
     ''' <summary>Raises a control's event as Windows Forms does, through its protected On method.</summary>
     Protected Shared Sub Raise(control As Control, name As String, e As EventArgs)
-        GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
+        control.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
     End Sub
 
     Protected Shared Function SameImage(image As Image, expected As Bitmap) As Boolean
