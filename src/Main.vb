@@ -564,8 +564,8 @@ Public Class Main
 
         ' Each word of the level is 0..32768, so dividing by 4 gives 0..8192, the Maximum of
         ' ProgressL and ProgressR.
-        ProgressL.Value = Math.Abs(Utils.HighWord(RetVal) / 4)
-        ProgressR.Value = Math.Abs(Utils.LowWord(RetVal) / 4)
+        ProgressL.Value = Math.Abs(Utils.LowWord(RetVal) / 4)
+        ProgressR.Value = Math.Abs(Utils.HighWord(RetVal) / 4)
 
         ' PictureBoxL2 and PictureBoxR2 sit in front of L1 and R1 at the same place and shrink as
         ' the level rises, uncovering the meter image. Full level gives 8192 / 133 ≈ 61.6, leaving

@@ -1,0 +1,202 @@
+''' <summary>tone.wav is 2 s of a 1055 Hz sine at 0.3 of full scale, 22050 Hz mono: 88200 bytes.
+''' tagged.mp3 is 3 s, 16000 Hz mono at 32 kbps, with title, artist and album.</summary>
+Public Class PlaybackTests
+    Inherits MainTest
+
+    ''' <summary>The level of tone.wav at full volume as the meters show it: 0.3 of 32768, by 4.</summary>
+    Private Const ToneLevel As Integer = 2457
+
+    ''' <summary>Main with a local list of tone.wav items named A, B, C...</summary>
+    Private Function OpenTones(count As Integer) As Main
+        WriteList("tracklist.dat", Enumerable.Range(0, count).Select(Function(i) ChrW(65 + i) & "#-#" & Tone).ToArray())
+        Return OpenMain()
+    End Function
+
+    Private Shared Function HasColour(image As Image, colour As Color) As Boolean
+        Dim bitmap As Bitmap = CType(image, Bitmap)
+        For x As Integer = 0 To bitmap.Width - 1
+            For y As Integer = 0 To bitmap.Height - 1
+                If bitmap.GetPixel(x, y).ToArgb() = colour.ToArgb() Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub J9_SelectingAFilePlaysItWithItsTags()
+        Dim form As Main = OpenLocal(Tagged)
+        PlayItem(form, 0)
+
+        Assert.Equal("tagged.mp3", form.LabelTrackName.Text)
+        Assert.Equal("Test Title  ->> [ 32 kbps, 16000 Hz, mono ]", form.LabelMeta.Text)
+        Assert.True(WaitFor(Function() form.LabelTimepos.Text = "00:01", 3))
+    End Sub
+
+    <Fact>
+    Public Sub J9_AFileThatCannotBeOpenedShowsTheErrorAndPlayCanBeTriedAgain()
+        Dim form As Main = OpenLocal(Path.Combine(Audio, "missing.wav"), Tone)
+        Dim shown As Boolean = False
+        WhenModal(Sub(box)
+                      shown = True
+                      box.Close()
+                  End Sub,
+                  Sub()
+                      form.ListViewFile.Items(0).Selected = True
+                      WaitFor(Function() shown)
+                  End Sub)
+
+        Assert.True(shown)
+        Assert.False(form.TimProgress.Enabled)
+        PlayItem(form, 1)
+    End Sub
+
+    <Fact>
+    Public Sub J10_PlayPauseHoldsAndResumes()
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        form.ButtonPlayPause.PerformClick()
+        Pump(0.3)
+        Dim held As Integer = form.ProgressBar.Value
+        Pump(0.5)
+
+        Assert.Equal(held, form.ProgressBar.Value)
+        Assert.True(SameImage(form.ButtonPlayPause.Image, Player.Resources.play))
+        form.ButtonPlayPause.PerformClick()
+        Assert.True(SameImage(form.ButtonPlayPause.Image, Player.Resources.pause))
+        Assert.True(WaitFor(Function() form.ProgressBar.Value > held, 1))
+    End Sub
+
+    <Fact>
+    Public Sub J11_StopEndsPlayback()
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        Assert.True(WaitFor(Function() form.ProgressBar.Value > 0))
+        form.ButtonStop.PerformClick()
+        Pump(0.3)
+
+        Assert.False(form.TimProgress.Enabled)
+        Assert.Equal("--:--", form.LabelTimepos.Text)
+        Assert.Equal("", form.LabelMeta.Text)
+        Assert.Equal(0, form.ProgressBar.Value)
+        Assert.Equal(62, form.PictureBoxL2.Height)
+        Assert.True(SameImage(form.ButtonPlayPause.Image, Player.Resources.play))
+    End Sub
+
+    <Fact>
+    Public Sub J12_NextAndPreviousWrapAtBothEnds()
+        Dim form As Main = OpenTones(3)
+        PlayItem(form, 2)
+        form.ButtonNext.PerformClick()
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        form.ButtonNext.PerformClick()
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "B"))
+        form.ButtonPrev.PerformClick()
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        form.ButtonPrev.PerformClick()
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "C"))
+    End Sub
+
+    <Fact>
+    Public Sub J13_ProgressShowsTheTimesAndMetersAndAClickSeeks()
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        Assert.True(WaitFor(Function() form.ProgressBar.Maximum > 0))
+        Raise(form.ProgressBar, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, form.ProgressBar.Width * 3 \ 4, 5, 0))
+
+        ' Played from the start, the time would need 1 s to reach 00:01.
+        Assert.True(WaitFor(Function() form.LabelTimepos.Text = "00:01", 0.7))
+        Assert.Equal(88200, form.ProgressBar.Maximum)
+        Assert.InRange(form.ProgressBar.Value, 66150, 88200)
+        Assert.Equal("00:00", form.LabelTimelength.Text)
+        Assert.InRange(form.ProgressL.Value, ToneLevel - 20, ToneLevel + 20)
+        Assert.Equal(62 - form.ProgressL.Value \ 133, form.PictureBoxL2.Height)
+    End Sub
+
+    <Fact>
+    Public Sub J13_TheLeftMeterShowsTheLeftSide()
+        Player.Settings.balance = -10
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        Assert.True(WaitFor(Function() form.ProgressL.Value > 0, 2))
+
+        Assert.Equal(0, form.ProgressR.Value)
+        Assert.Equal(62, form.PictureBoxR2.Height)
+    End Sub
+
+    <Fact>
+    Public Sub J14_EndOfTrackGoesOnToTheNextAndWraps()
+        Dim form As Main = OpenTones(2)
+        PlayItem(form, 1)
+        Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
+
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        Assert.True(form.ListViewFile.Items(0).Selected)
+    End Sub
+
+    <Fact>
+    Public Sub J14_RepeatPlaysTheTrackAgainAndRandomPicksAnItem()
+        Player.Settings.repeat = True
+        Dim form As Main = OpenTones(3)
+        PlayItem(form, 1)
+        Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled))
+        Assert.Equal("B", form.LabelTrackName.Text)
+        form.Close()
+
+        Player.Settings.repeat = False
+        Player.Settings.random = True
+        form = OpenTones(3)
+        PlayItem(form, 1)
+        ' With nothing selected, whichever item is picked starts.
+        form.ListViewFile.SelectedItems.Clear()
+        Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
+        Assert.True(WaitFor(Function() form.TimProgress.Enabled))
+        Assert.Equal(1, form.ListViewFile.SelectedItems.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J15_RepeatAndRandomToggleAndAreSaved()
+        Dim form As Main = OpenMain()
+        form.BtnRepeat.PerformClick()
+        form.BtnRandom.PerformClick()
+
+        Assert.True(Player.Settings.repeat)
+        Assert.True(Player.Settings.random)
+        Assert.True(SameImage(form.BtnRepeat.Image, Player.Resources.repeat_on))
+        Assert.True(SameImage(form.BtnRandom.Image, Player.Resources.random_on))
+        form.BtnRepeat.PerformClick()
+        form.BtnRandom.PerformClick()
+        Assert.False(Player.Settings.repeat)
+        Assert.False(Player.Settings.random)
+        Assert.True(SameImage(form.BtnRepeat.Image, Player.Resources.repeat))
+        Assert.True(SameImage(form.BtnRandom.Image, Player.Resources.random))
+    End Sub
+
+    <Fact>
+    Public Sub J16_VolumeSetsTheStreamVolumeAndIsSaved()
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        Assert.True(WaitFor(Function() form.ProgressL.Value > ToneLevel - 20))
+        form.MacTrackVolume.Value = 50
+        Raise(form.MacTrackVolume, "Scroll", EventArgs.Empty)
+
+        Assert.Equal("50", form.LabelVolumeText.Text)
+        Assert.Equal("50", Player.Settings.setvolume)
+        Assert.True(WaitFor(Function() Math.Abs(form.ProgressL.Value - ToneLevel \ 2) < 20, 1))
+    End Sub
+
+    <Fact>
+    Public Sub J17_EachVisualDrawsTheSpectrumAndDoubleClickCyclesThem()
+        Dim form As Main = OpenTones(1)
+        PlayItem(form, 0)
+        ' The saved style 1 draws orange-red bars.
+        Assert.True(WaitFor(Function() HasColour(form.PicVisL.Image, Color.OrangeRed), 1))
+        Raise(form.PicVisL, "DoubleClick", EventArgs.Empty)
+        Assert.Equal(2, Player.Settings.visnumber)
+        Assert.True(WaitFor(Function() HasColour(form.PicVisL.Image, Color.Green), 1))
+        Raise(form.PicVisR, "DoubleClick", EventArgs.Empty)
+        Assert.Equal(0, Player.Settings.visnumber)
+        Assert.True(WaitFor(Function() HasColour(form.PicVisL.Image, Color.Azure), 1))
+    End Sub
+
+End Class
