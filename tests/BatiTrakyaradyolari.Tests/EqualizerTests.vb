@@ -1,9 +1,6 @@
 Public Class EqualizerTests
     Inherits MainTest
 
-    ''' <summary>The level of tone.wav, a 1055 Hz sine at 0.3 of full scale, as the meters show it.</summary>
-    Private Const ToneLevel As Integer = 2457
-
     Private Function OpenEqualizer(form As Main) As Equalizer
         form.BtnEqualizer.PerformClick()
         Return CType(Application.OpenForms("Equalizer"), Equalizer)

@@ -15,6 +15,9 @@ Public MustInherit Class MainTest
     Protected Shared ReadOnly Audio As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
     Protected ReadOnly Tagged As String = Path.Combine(Audio, "tagged.mp3")
     Protected ReadOnly Tone As String = Path.Combine(Audio, "tone.wav")
+    ''' <summary>The level of tone.wav, a 1055 Hz sine at 0.3 of full scale, as the meters show
+    ''' it: 0.3 of 32768, by 4.</summary>
+    Protected Const ToneLevel As Integer = 2457
     Private stations As Process
 
     Shared Sub New()
@@ -88,6 +91,12 @@ Public MustInherit Class MainTest
 
     Protected Shared Function SameImage(image As Image, expected As Bitmap) As Boolean
         Return CType(image, Bitmap).GetPixel(0, 0) = expected.GetPixel(0, 0)
+    End Function
+
+    ''' <summary>The list's rows as "name|info|path".</summary>
+    Protected Shared Function Rows(form As Main) As String()
+        Return form.ListViewFile.Items.Cast(Of ListViewItem).Select(
+            Function(i) i.Text & "|" & i.SubItems(1).Text & "|" & i.SubItems(2).Text).ToArray()
     End Function
 
     ''' <summary>Writes a list file as ListSave does, one "name#info#path" line an item.</summary>

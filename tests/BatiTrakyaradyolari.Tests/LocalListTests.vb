@@ -3,11 +3,6 @@ Imports System.Reflection
 Public Class LocalListTests
     Inherits MainTest
 
-    Private Shared Function Rows(form As Main) As String()
-        Return form.ListViewFile.Items.Cast(Of ListViewItem).Select(
-            Function(i) i.Text & "|" & i.SubItems(1).Text & "|" & i.SubItems(2).Text).ToArray()
-    End Function
-
     ''' <summary>Answers Mono's file dialog as a user does: types the quoted names and presses Open.</summary>
     Private Shared Sub ChooseFiles(dialog As FileDialog, ParamArray files() As String)
         Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)

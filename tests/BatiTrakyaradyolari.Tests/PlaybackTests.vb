@@ -3,9 +3,6 @@
 Public Class PlaybackTests
     Inherits MainTest
 
-    ''' <summary>The level of tone.wav at full volume as the meters show it: 0.3 of 32768, by 4.</summary>
-    Private Const ToneLevel As Integer = 2457
-
     ''' <summary>Main with a local list of tone.wav items named A, B, C...</summary>
     Private Function OpenTones(count As Integer) As Main
         WriteList("tracklist.dat", Enumerable.Range(0, count).Select(Function(i) ChrW(65 + i) & "#-#" & Tone).ToArray())

@@ -9,11 +9,6 @@ Public Class RadioTests
         Player.Settings.radiolist = True
     End Sub
 
-    Private Shared Function Rows(form As Main) As String()
-        Return form.ListViewFile.Items.Cast(Of ListViewItem).Select(
-            Function(i) i.Text & "|" & i.SubItems(1).Text & "|" & i.SubItems(2).Text).ToArray()
-    End Function
-
     Private Shared Function Served(url As String) As String()
         Dim root As String = url.Replace("/android.php", "/stream/")
         Return {"Radyo Deneme|Gümülcine-Pop|" & root & "1", "Trakya FM|İskeçe-Türkü|" & root & "2", "Rodop Sesi|Dedeağaç-Haber|" & root & "3"}
