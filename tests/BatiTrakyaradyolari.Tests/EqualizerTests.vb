@@ -46,7 +46,7 @@ Public Class EqualizerTests
         Raise(equalizer.Preamp, "Scroll", EventArgs.Empty)
         Assert.Equal(10, Player.Settings.preamp)
         form.ButtonNext.PerformClick()
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "B"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "B"))
         ' The next stream gets the band's +10 dB at the saved preamp's 0 dB.
         Assert.True(WaitFor(Function() form.ProgressL.Value > ToneLevel * 2.5, 1))
     End Sub

@@ -115,10 +115,16 @@ Public MustInherit Class MainTest
         Return OpenMain()
     End Function
 
+    ''' <summary>True once a stream plays and the worker that opened it has finished, so that the
+    ''' next item can be opened.</summary>
+    Protected Shared Function Playing(form As Main) As Boolean
+        Return form.TimProgress.Enabled AndAlso Not form.BackgroundWorkerPlay.IsBusy
+    End Function
+
     ''' <summary>Selects an item as a click does, and waits until its stream plays.</summary>
     Protected Shared Sub PlayItem(form As Main, index As Integer)
         form.ListViewFile.Items(index).Selected = True
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled), "the item did not start")
+        Assert.True(WaitFor(Function() Playing(form)), "the item did not start")
     End Sub
 
     ''' <summary>Starts the stations stand-in on a free loopback port and points the setting at it.</summary>

@@ -44,6 +44,7 @@ Public Class PlaybackTests
 
         Assert.True(shown)
         Assert.False(form.TimProgress.Enabled)
+        Assert.True(WaitFor(Function() Not form.BackgroundWorkerPlay.IsBusy))
         PlayItem(form, 1)
     End Sub
 
@@ -84,13 +85,13 @@ Public Class PlaybackTests
         Dim form As Main = OpenTones(3)
         PlayItem(form, 2)
         form.ButtonNext.PerformClick()
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "A"))
         form.ButtonNext.PerformClick()
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "B"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "B"))
         form.ButtonPrev.PerformClick()
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "A"))
         form.ButtonPrev.PerformClick()
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "C"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "C"))
     End Sub
 
     <Fact>
@@ -126,7 +127,7 @@ Public Class PlaybackTests
         PlayItem(form, 1)
         Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
 
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled AndAlso form.LabelTrackName.Text = "A"))
+        Assert.True(WaitFor(Function() Playing(form) AndAlso form.LabelTrackName.Text = "A"))
         Assert.True(form.ListViewFile.Items(0).Selected)
     End Sub
 
@@ -136,7 +137,7 @@ Public Class PlaybackTests
         Dim form As Main = OpenTones(3)
         PlayItem(form, 1)
         Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled))
+        Assert.True(WaitFor(Function() Playing(form)))
         Assert.Equal("B", form.LabelTrackName.Text)
         form.Close()
 
@@ -147,7 +148,7 @@ Public Class PlaybackTests
         ' With nothing selected, whichever item is picked starts.
         form.ListViewFile.SelectedItems.Clear()
         Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
-        Assert.True(WaitFor(Function() form.TimProgress.Enabled))
+        Assert.True(WaitFor(Function() Playing(form)))
         Assert.Equal(1, form.ListViewFile.SelectedItems.Count)
     End Sub
 
