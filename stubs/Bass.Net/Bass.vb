@@ -262,7 +262,6 @@ Namespace Un4seen.Bass
             Dim ch As Channel = GetChannel(handle)
             If ch Is Nothing Then Return False
             If restart Then ch.Seek(0)
-            If ch.State = BASSActive.BASS_ACTIVE_STOPPED Then ch.Seek(ch.Position)
             ch.State = BASSActive.BASS_ACTIVE_PLAYING
             ch.Clock.Start()
             Return True
