@@ -200,42 +200,38 @@ Namespace Un4seen.Bass
         Private Shared Function Decode(data() As Byte) As Channel
             Try
                 Using reader As New WaveFileReader(New MemoryStream(data))
-                    Return ReadAll(reader.ToSampleProvider())
+                    Dim provider As ISampleProvider = reader.ToSampleProvider()
+                    Return ReadAll(AddressOf provider.Read, reader.WaveFormat.SampleRate, reader.WaveFormat.Channels)
                 End Using
             Catch
             End Try
             Try
                 Using reader As New AiffFileReader(New MemoryStream(data))
-                    Return ReadAll(reader.ToSampleProvider())
+                    Dim provider As ISampleProvider = reader.ToSampleProvider()
+                    Return ReadAll(AddressOf provider.Read, reader.WaveFormat.SampleRate, reader.WaveFormat.Channels)
                 End Using
             Catch
             End Try
             Try
                 Using mp3 As New NLayer.MpegFile(New MemoryStream(data))
-                    Dim samples As New List(Of Single)
-                    Dim block(8191) As Single
-                    Dim count As Integer = mp3.ReadSamples(block, 0, block.Length)
-                    While count > 0
-                        samples.AddRange(block.Take(count))
-                        count = mp3.ReadSamples(block, 0, block.Length)
-                    End While
-                    If samples.Count = 0 Then Return Nothing
-                    Return New Channel With {.Samples = samples.ToArray(), .Rate = mp3.SampleRate, .Chans = mp3.Channels}
+                    Return ReadAll(AddressOf mp3.ReadSamples, mp3.SampleRate, mp3.Channels)
                 End Using
             Catch
                 Return Nothing
             End Try
         End Function
 
-        Private Shared Function ReadAll(provider As ISampleProvider) As Channel
+        ''' <summary>All the samples that read gives, as a channel; Nothing when it gives none.</summary>
+        Private Shared Function ReadAll(read As Func(Of Single(), Integer, Integer, Integer), rate As Integer, chans As Integer) As Channel
             Dim samples As New List(Of Single)
             Dim block(8191) As Single
-            Dim count As Integer = provider.Read(block, 0, block.Length)
+            Dim count As Integer = read(block, 0, block.Length)
             While count > 0
                 samples.AddRange(block.Take(count))
-                count = provider.Read(block, 0, block.Length)
+                count = read(block, 0, block.Length)
             End While
-            Return New Channel With {.Samples = samples.ToArray(), .Rate = provider.WaveFormat.SampleRate, .Chans = provider.WaveFormat.Channels}
+            If samples.Count = 0 Then Return Nothing
+            Return New Channel With {.Samples = samples.ToArray(), .Rate = rate, .Chans = chans}
         End Function
 
         Public Shared Function BASS_StreamFree(handle As Integer) As Boolean
