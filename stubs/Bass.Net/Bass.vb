@@ -198,20 +198,16 @@ Namespace Un4seen.Bass
         End Function
 
         Private Shared Function Decode(data() As Byte) As Channel
-            Try
-                Using reader As New WaveFileReader(New MemoryStream(data))
-                    Dim provider As ISampleProvider = reader.ToSampleProvider()
-                    Return ReadAll(AddressOf provider.Read, reader.WaveFormat.SampleRate, reader.WaveFormat.Channels)
-                End Using
-            Catch
-            End Try
-            Try
-                Using reader As New AiffFileReader(New MemoryStream(data))
-                    Dim provider As ISampleProvider = reader.ToSampleProvider()
-                    Return ReadAll(AddressOf provider.Read, reader.WaveFormat.SampleRate, reader.WaveFormat.Channels)
-                End Using
-            Catch
-            End Try
+            For Each open As Func(Of Stream, WaveStream) In New Func(Of Stream, WaveStream)() {
+                    Function(s) New WaveFileReader(s), Function(s) New AiffFileReader(s)}
+                Try
+                    Using reader As WaveStream = open(New MemoryStream(data))
+                        Dim provider As ISampleProvider = reader.ToSampleProvider()
+                        Return ReadAll(AddressOf provider.Read, reader.WaveFormat.SampleRate, reader.WaveFormat.Channels)
+                    End Using
+                Catch
+                End Try
+            Next
             Try
                 Using mp3 As New NLayer.MpegFile(New MemoryStream(data))
                     Return ReadAll(AddressOf mp3.ReadSamples, mp3.SampleRate, mp3.Channels)
