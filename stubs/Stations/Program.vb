@@ -11,6 +11,7 @@ Module Program
     Private Const Seconds As Integer = 10
 
     Private stations As JArray
+    Private list As Byte()
 
     Sub Main(args() As String)
         Dim root As String = "http://" & args(0) & ":" & args(1)
@@ -19,6 +20,7 @@ Module Program
         For Each station As JObject In stations
             station("adres") = root & CStr(station("adres"))
         Next
+        list = Text.Encoding.UTF8.GetBytes(data.ToString())
         Dim listener As New HttpListener()
         listener.Prefixes.Add(root & "/")
         listener.Start()
@@ -35,9 +37,8 @@ Module Program
         Try
             Dim index As Integer = stations.ToList().FindIndex(Function(s) New Uri(CStr(s("adres"))).AbsolutePath = path)
             If path = "/android.php" Then
-                Dim body() As Byte = Text.Encoding.UTF8.GetBytes(New JObject(New JProperty("radyolar", stations)).ToString())
                 response.ContentType = "application/json; charset=utf-8"
-                response.OutputStream.Write(body, 0, body.Length)
+                response.OutputStream.Write(list, 0, list.Length)
             ElseIf index >= 0 Then
                 response.SendChunked = True
                 response.ContentType = "audio/wav"

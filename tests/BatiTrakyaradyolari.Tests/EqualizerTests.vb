@@ -7,8 +7,7 @@ Public Class EqualizerTests
     End Function
 
     Private Function PlayTones() As Main
-        WriteList("tracklist.dat", "A#-#" & Tone, "B#-#" & Tone)
-        Dim form As Main = OpenMain()
+        Dim form As Main = OpenTones(2)
         PlayItem(form, 0)
         Return form
     End Function

@@ -115,6 +115,12 @@ Public MustInherit Class MainTest
         Return OpenMain()
     End Function
 
+    ''' <summary>Main with a local list of tone.wav items named A, B, C...</summary>
+    Protected Function OpenTones(count As Integer) As Main
+        WriteList("tracklist.dat", Enumerable.Range(0, count).Select(Function(i) ChrW(65 + i) & "#-#" & Tone).ToArray())
+        Return OpenMain()
+    End Function
+
     ''' <summary>True once a stream plays and the worker that opened it has finished, so that the
     ''' next item can be opened.</summary>
     Protected Shared Function Playing(form As Main) As Boolean

@@ -3,12 +3,6 @@
 Public Class PlaybackTests
     Inherits MainTest
 
-    ''' <summary>Main with a local list of tone.wav items named A, B, C...</summary>
-    Private Function OpenTones(count As Integer) As Main
-        WriteList("tracklist.dat", Enumerable.Range(0, count).Select(Function(i) ChrW(65 + i) & "#-#" & Tone).ToArray())
-        Return OpenMain()
-    End Function
-
     Private Shared Function HasColour(image As Image, colour As Color) As Boolean
         Dim bitmap As Bitmap = CType(image, Bitmap)
         For x As Integer = 0 To bitmap.Width - 1
