@@ -185,7 +185,7 @@ Public Class Main
     Private Sub ButtonNext_Click(sender As Object, e As EventArgs) Handles ButtonNext.Click
         ' streamLink is empty until an item has been chosen, and bgplay False means an open is
         ' already running.
-        If streamLink <> "" And bgplay = True Then
+        If streamLink <> "" And bgplay = True And ListViewFile.Items.Count > 0 Then
             Dim count As Integer = ListViewFile.Items.Count
             Dim newselect As Integer = selecteditem + 1
             If newselect < count Then
@@ -199,7 +199,7 @@ Public Class Main
     End Sub
 
     Private Sub ButtonPrev_Click(sender As Object, e As EventArgs) Handles ButtonPrev.Click
-        If streamLink <> "" And bgplay = True Then
+        If streamLink <> "" And bgplay = True And ListViewFile.Items.Count > 0 Then
             Dim count As Integer = ListViewFile.Items.Count
             Dim newselect As Integer = selecteditem - 1
             If newselect > -1 Then
@@ -354,7 +354,7 @@ Public Class Main
             End If
         Else
             If streamLink <> "" Then
-                If bgplay = True Then
+                If bgplay = True And BackgroundWorkerPlay.IsBusy = False Then
                     bgplay = False
                     BackgroundWorkerPlay.RunWorkerAsync()
                 End If
@@ -404,6 +404,7 @@ Public Class Main
         End If
 
         TimProgress.Enabled = True
+        paused = True
         ButtonPlayPause.Image = My.Resources.pause
 
         ' Reloaded from settings because BumpVisual saves each change there.
@@ -499,9 +500,12 @@ Public Class Main
             If repeat = True Then
                 ' TimProgress is already disabled here, so the click handler takes its opening
                 ' branch and opens streamLink again instead of toggling pause.
+                Bass.BASS_StreamFree(strm)
                 ButtonPlayPause_Click(sender, e)
-            Else
+            ElseIf ListViewFile.Items.Count > 0 Then
                 Dim count As Integer = ListViewFile.Items.Count
+                ' With no selection left, selecting the item that played starts it again.
+                ListViewFile.SelectedItems.Clear()
                 If random = True Then
                     ' Static keeps one Random across ticks. Next(0, count) returns 0..count-1.
                     Static r As New System.Random
@@ -536,12 +540,13 @@ Public Class Main
             time_diff = time_total - time_length
 
             If urlFile = True Then
-                ' Byte units keep the bar and BASS_ChannelSetPosition on the same scale.
-                ProgressBar.Maximum = bytetotal
+                ' The bar counts KiB, so a file of more than 2 GiB of samples stays in its Integer
+                ' range. ProgressBar_MouseDown seeks on the same scale.
+                ProgressBar.Maximum = bytetotal \ 1024
                 Try
                     ' A Value outside 0..Maximum throws ArgumentOutOfRangeException, and the catch
                     ' leaves the bar as it was.
-                    ProgressBar.Value = bytepos
+                    ProgressBar.Value = bytepos \ 1024
                 Catch
                 End Try
             End If
@@ -551,7 +556,7 @@ Public Class Main
 
             ' A length that is not positive, as for a stream with no known end, shows "--:--"
             ' instead of the time left.
-            If Convert.ToInt32(bytetotal) > 0 Then
+            If bytetotal > 0 Then
                 LabelTimelength.Text = Utils.FixTimespan(time_diff, "MMSS")
             Else
                 LabelTimelength.Text = "--:--"
@@ -618,9 +623,9 @@ Public Class Main
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
             For i As Integer = 0 To files.Length - 1
-                ' The extension must match an entry exactly, leading dot included, and the
-                ' comparison is case-sensitive. The list mirrors the filter in BtnBrowse_Click.
-                If (Array.IndexOf(New String() {".mp3", ".mp2", ".mp1", ".mpga", ".m4a", ".m4b", ".mp4", ".m4r", ".aac", ".wav", ".wma", ".aiff", ".aif", ".ac3", ".oga", ".ogg", ".flac", ".fla", ".ts"}, My.Computer.FileSystem.GetFileInfo(files(i)).Extension) >= 0) Then
+                ' The extension, in lower case, must match an entry, leading dot included. The list
+                ' mirrors the filter in BtnBrowse_Click.
+                If (Array.IndexOf(New String() {".mp3", ".mp2", ".mp1", ".mpga", ".m4a", ".m4b", ".mp4", ".m4r", ".aac", ".wav", ".wma", ".aiff", ".aif", ".ac3", ".oga", ".ogg", ".flac", ".fla", ".ts"}, My.Computer.FileSystem.GetFileInfo(files(i)).Extension.ToLower) >= 0) Then
                     Dim TI As TAG_INFO = BassTags.BASS_TAG_GetFromFile(files(i))
                     If TI IsNot Nothing Then
                         Dim dname As String
@@ -655,6 +660,7 @@ Public Class Main
 
         LabelError.Visible = False
         ListViewFile.Clear()
+        selecteditem = 0
         ListViewFile.Columns.Add("Title", 100, HorizontalAlignment.Left)
         ListViewFile.Columns.Add("Artist", 100, HorizontalAlignment.Left)
 
@@ -671,10 +677,9 @@ Public Class Main
             If nowTime.Subtract(APIstartTime).Days > 5 Or (File.Exists(myListlFile + "\BT-Radyolari\radiolist.dat") = False) Then
                 PictureBoxLoad.Visible = True
                 ListViewFile.Visible = False
-                BackgroundWorker.RunWorkerAsync()
-                ' The time is stamped when the request starts, not when it succeeds.
-                ' BackgroundUpdate resets it on failure so the next ListChange fetches again.
-                My.Settings.startTime = nowTime
+                ' A fetch that is still running fills the list when it ends. BackgroundUpdate
+                ' stamps the time only when the stations arrive and are shown.
+                If BackgroundWorker.IsBusy = False Then BackgroundWorker.RunWorkerAsync()
             Else
 
                 If File.Exists(myListlFile + "\BT-Radyolari\radiolist.dat") Then
@@ -738,11 +743,11 @@ Public Class Main
 
     Private Sub ProgressBar_MouseDown(sender As Object, e As MouseEventArgs) Handles ProgressBar.MouseDown
         If urlFile = True Then
-            ' The click's share of the width picks the byte: 173 of 346 px on a 1,000,000-byte
-            ' track seeks to byte 500,000.
+            ' The click's share of the width picks the KiB: 173 of 346 px on a 1,000-KiB track seeks
+            ' to KiB 500, byte 512,000.
             Dim pos As Double = (Convert.ToDouble(e.X) / Convert.ToDouble(ProgressBar.Width)) * (ProgressBar.Maximum - ProgressBar.Minimum)
             ProgressBar.Value = Convert.ToInt32(pos)
-            Bass.BASS_ChannelSetPosition(strm, Convert.ToInt32(pos))
+            Bass.BASS_ChannelSetPosition(strm, Convert.ToInt64(pos) * 1024)
         End If
     End Sub
 
@@ -776,7 +781,9 @@ Public Class Main
         PictureBoxLoad.Visible = False
         ListViewFile.Visible = True
 
-
+        ' The list was switched to local files while the stations loaded: they are not shown, and
+        ' the unstamped time makes the radio list fetch them again.
+        If radiolist = False Then Exit Sub
         If radyolar IsNot Nothing Then
             Dim radyo As JObject
             For Each radyo In radyolar
@@ -789,6 +796,7 @@ Public Class Main
                 ListViewFile.Items.Add(lvi)
 
             Next
+            My.Settings.startTime = Date.Now
         Else
             LabelError.Visible = True
             My.Settings.startTime = "01.01.2023 00:00:00"

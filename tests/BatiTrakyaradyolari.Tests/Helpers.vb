@@ -147,6 +147,28 @@ Public MustInherit Class MainTest
         Return url
     End Function
 
+    ''' <summary>Points the stations setting at a loopback port that takes requests and leaves them
+    ''' waiting until Answer is called, as a slow service does.</summary>
+    Protected Shared Function HoldStations() As TcpListener
+        Dim held As New TcpListener(Net.IPAddress.Loopback, 0)
+        held.Start()
+        Player.Settings("stationsUrl") = "http://127.0.0.1:" & CType(held.LocalEndpoint, Net.IPEndPoint).Port & "/android.php"
+        Return held
+    End Function
+
+    ''' <summary>Answers the next request that waits at a held port with a list of one station.</summary>
+    Protected Shared Sub Answer(held As TcpListener, name As String, address As String)
+        Using client As TcpClient = held.AcceptTcpClient()
+            Dim stream As NetworkStream = client.GetStream()
+            Dim reader As New StreamReader(stream)
+            While reader.ReadLine() <> ""
+            End While
+            Dim station As New JObject From {{"name", name}, {"sehir", "Şehir"}, {"tur", "Tür"}, {"adres", address}}
+            Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("HTTP/1.0 200 OK" & vbCrLf & vbCrLf & New JObject From {{"radyolar", New JArray(station)}}.ToString())
+            stream.Write(reply, 0, reply.Length)
+        End Using
+    End Sub
+
     Private Shared Function Answers(url As String) As Boolean
         Try
             Call New Net.WebClient().DownloadString(url)

@@ -50,6 +50,10 @@ Public Class LocalListTests
         Dim form As Main = OpenLocal(Tone, Tone, Tagged)
         PlayItem(form, 2)
         form.BtnRemove.PerformClick()
+        ' The track plays on; next, previous and its end find an empty list.
+        form.ButtonNext.PerformClick()
+        form.ButtonPrev.PerformClick()
+        Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
 
         Assert.Empty(Rows(form))
         Assert.Equal(2, form.ListViewFile.Columns.Count)

@@ -97,8 +97,8 @@ Public Class PlaybackTests
 
         ' Played from the start, the time would need 1 s to reach 00:01.
         Assert.True(WaitFor(Function() form.LabelTimepos.Text = "00:01", 0.7))
-        Assert.Equal(88200, form.ProgressBar.Maximum)
-        Assert.InRange(form.ProgressBar.Value, 66150, 88200)
+        Assert.Equal(88200 \ 1024, form.ProgressBar.Maximum)
+        Assert.InRange(form.ProgressBar.Value, 66150 \ 1024, 88200 \ 1024)
         Assert.Equal("00:00", form.LabelTimelength.Text)
         Assert.InRange(form.ProgressL.Value, ToneLevel - 20, ToneLevel + 20)
         Assert.Equal(62 - form.ProgressL.Value \ 133, form.PictureBoxL2.Height)
@@ -137,13 +137,12 @@ Public Class PlaybackTests
 
         Player.Settings.repeat = False
         Player.Settings.random = True
-        form = OpenTones(3)
-        PlayItem(form, 1)
-        ' With nothing selected, whichever item is picked starts.
-        form.ListViewFile.SelectedItems.Clear()
+        ' In a one-item list random picks the item that has just played, and it starts again.
+        form = OpenTones(1)
+        PlayItem(form, 0)
         Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
         Assert.True(WaitFor(Function() Playing(form)))
-        Assert.Equal(1, form.ListViewFile.SelectedItems.Count)
+        Assert.True(form.ListViewFile.Items(0).Selected)
     End Sub
 
     <Fact>

@@ -73,6 +73,23 @@ Public Class RadioTests
         Assert.Equal(Served(url), Rows(form))
     End Sub
 
+    <Fact>
+    Public Sub J3_TheXButtonPressedTwiceWaitsForTheFetchAndTheNewListPlays()
+        WriteList("radiolist.dat", "A#-#" & Tone, "B#-#" & Tone, "C#-#" & Tone)
+        Dim form As Main = OpenMain()
+        PlayItem(form, 2)
+        form.ButtonStop.PerformClick()
+        Dim held As TcpListener = HoldStations()
+        form.BtnRemove.PerformClick()
+        form.BtnRemove.PerformClick()
+        Answer(held, "Tek", Tone)
+        held.Stop()
+
+        Assert.True(WaitFor(Function() form.ListViewFile.Items.Count = 1))
+        PlayItem(form, 0)
+        Assert.Equal("Tek", form.LabelTrackName.Text)
+    End Sub
+
     ''' <summary>Fills the Add link dialog as a user does and presses the given button.</summary>
     Private Shared Sub AddLink(form As Main, url As String, name As String, Optional ok As Boolean = True)
         WhenModal(Sub(modal)
@@ -102,6 +119,27 @@ Public Class RadioTests
         AddLink(form, "http://127.0.0.1:9/iptal", "İptal", ok:=False)
 
         Assert.Equal({"http://127.0.0.1:9/adsiz|-|http://127.0.0.1:9/adsiz"}, Rows(form))
+    End Sub
+
+    <Fact>
+    Public Sub J8_StationsThatArriveAfterASwitchStayOutOfTheLocalList()
+        WriteList("tracklist.dat", "A#-#" & Tone)
+        Dim held As TcpListener = HoldStations()
+        Player.Settings.startTime = "10.10.2021 10:10:10"
+        Dim form As Main = OpenMain()
+        form.BtnLstChange.PerformClick()
+        Answer(held, "Geç", Tone)
+        Assert.True(WaitFor(Function() Not form.BackgroundWorker.IsBusy))
+
+        Assert.Equal({"A|-|" & Tone}, Rows(form))
+        ' Back on the radio list the stations are fetched again, not read from the empty list the
+        ' switch saved.
+        form.BtnLstChange.PerformClick()
+        Assert.True(form.BackgroundWorker.IsBusy)
+        Answer(held, "Geç", Tone)
+        held.Stop()
+        Assert.True(WaitFor(Function() form.ListViewFile.Items.Count = 1))
+        Assert.Equal("Geç", form.ListViewFile.Items(0).Text)
     End Sub
 
     <Fact>
