@@ -49,10 +49,8 @@ Public Class RadioTests
 
     <Fact>
     Public Sub J2_AnAddressThatDoesNotAnswerShowsTheErrorAndTheNextStartFetches()
-        Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Player.Settings("stationsUrl") = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/android.php"
-        probe.Stop()
+        ' A held port, closed again, refuses the request.
+        HoldStations().Stop()
         Player.Settings.startTime = "10.10.2021 10:10:10"
         Dim form As Main = OpenMain()
 
