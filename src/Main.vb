@@ -61,14 +61,14 @@ Public Class Main
     Private ReadOnly customfont As PrivateFontCollection = New PrivateFontCollection
 
 #End Region
-    Dim myListlFile As String = ""
+    Dim appDataFolder As String = ""
 
     Dim Pos As Point
 
     ''' <summary>
     ''' Lets BackgroundUpdate be called on the UI thread.
     ''' </summary>
-    Public Delegate Sub ChangeTextsSafe(percent As JToken)
+    Public Delegate Sub BackgroundUpdateSafe(radyolar As JToken)
     Public Delegate Sub PlayBackgroundSafe()
 
 
@@ -90,10 +90,9 @@ Public Class Main
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' This holds only the folder path; ListSave and ListChange append the BT-Radyolari file
-        ' names.
-        myListlFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-        Directory.CreateDirectory(myListlFile + "\BT-Radyolari")
+        ' ListSave and ListChange append the BT-Radyolari file names to this folder.
+        appDataFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        Directory.CreateDirectory(appDataFolder + "\BT-Radyolari")
 
         BassNet.Registration("registered.user@example.com",
                            "YOUR-BASS-REGISTRATION-KEY")
@@ -420,7 +419,7 @@ Public Class Main
     Private Sub BackgroundWorkerPlay_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerPlay.DoWork
 
         ' background thread -> trigger update the UI in the main thread
-        Dim changeper As New PlayBackgroundSafe(AddressOf PlayBackground)
+        Dim playSafe As New PlayBackgroundSafe(AddressOf PlayBackground)
         ' Need to call Invoke here to access/modify the UI since 
         ' we're on a background thread otherwise it would cross thread.
         ' ie - the main thread and the background thread when assigning values
@@ -444,7 +443,7 @@ Public Class Main
 
 
         ' Invoke blocks this worker until PlayBackground has finished on the UI thread.
-        Me.Invoke(changeper)
+        Me.Invoke(playSafe)
 
     End Sub
 
@@ -592,11 +591,10 @@ Public Class Main
         Dim Writer As System.IO.StreamWriter
 
         If radiolist = True Then
-            ' myListlFile is the AppData folder, not a file, and both lists live in its
-            ' BT-Radyolari subfolder. The file is overwritten on each save.
-            Writer = New System.IO.StreamWriter(myListlFile + "\BT-Radyolari\radiolist.dat")
+            ' Both lists live in the BT-Radyolari subfolder. The file is overwritten on each save.
+            Writer = New System.IO.StreamWriter(appDataFolder + "\BT-Radyolari\radiolist.dat")
         Else
-            Writer = New System.IO.StreamWriter(myListlFile + "\BT-Radyolari\tracklist.dat")
+            Writer = New System.IO.StreamWriter(appDataFolder + "\BT-Radyolari\tracklist.dat")
         End If
 
 
@@ -674,7 +672,7 @@ Public Class Main
             ' Days counts whole days, so the cache is kept until six full days have passed: 5 days
             ' 23 hours gives Days = 5 and reuses the file. A missing cache file forces the fetch
             ' whatever the age.
-            If nowTime.Subtract(APIstartTime).Days > 5 Or (File.Exists(myListlFile + "\BT-Radyolari\radiolist.dat") = False) Then
+            If nowTime.Subtract(APIstartTime).Days > 5 Or (File.Exists(appDataFolder + "\BT-Radyolari\radiolist.dat") = False) Then
                 PictureBoxLoad.Visible = True
                 ListViewFile.Visible = False
                 ' A fetch that is still running fills the list when it ends. BackgroundUpdate
@@ -682,11 +680,11 @@ Public Class Main
                 If BackgroundWorker.IsBusy = False Then BackgroundWorker.RunWorkerAsync()
             Else
 
-                If File.Exists(myListlFile + "\BT-Radyolari\radiolist.dat") Then
+                If File.Exists(appDataFolder + "\BT-Radyolari\radiolist.dat") Then
 
                     Dim satirlar() As String
 
-                    satirlar = File.ReadAllLines(myListlFile + "\BT-Radyolari\radiolist.dat")
+                    satirlar = File.ReadAllLines(appDataFolder + "\BT-Radyolari\radiolist.dat")
                     For Each satir As String In satirlar
                         ' A line with fewer than three "#"-separated fields throws
                         ' IndexOutOfRangeException.
@@ -706,12 +704,12 @@ Public Class Main
 
             BtnLstChange.Image = My.Resources.radio
 
-            If File.Exists(myListlFile + "\BT-Radyolari\tracklist.dat") Then
+            If File.Exists(appDataFolder + "\BT-Radyolari\tracklist.dat") Then
 
 
                 Dim satirlar() As String
 
-                satirlar = File.ReadAllLines(myListlFile + "\BT-Radyolari\tracklist.dat")
+                satirlar = File.ReadAllLines(appDataFolder + "\BT-Radyolari\tracklist.dat")
                 For Each satir As String In satirlar
                     Dim kelime() As String = satir.Split("#")
                     Dim lvi As New ListViewItem(kelime(0))
@@ -809,7 +807,7 @@ Public Class Main
     Private Sub BackgroundWorker_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker.DoWork
 
         ' background thread -> trigger update the UI in the main thread
-        Dim changeper As New ChangeTextsSafe(AddressOf BackgroundUpdate)
+        Dim updateSafe As New BackgroundUpdateSafe(AddressOf BackgroundUpdate)
         ' Need to call Invoke here to access/modify the UI since 
         ' we're on a background thread otherwise it would cross thread.
         ' ie - the main thread and the background thread when assigning values
@@ -822,12 +820,12 @@ Public Class Main
 
             radyolar = oData.SelectToken("radyolar")
 
-            Me.Invoke(changeper, radyolar)
+            Me.Invoke(updateSafe, radyolar)
 
         Catch
             ' The argument is wrapped in an array because Nothing passed alone to the ParamArray
             ' would send no arguments instead of one null JToken.
-            Me.Invoke(changeper, New Object() {Nothing})
+            Me.Invoke(updateSafe, New Object() {Nothing})
         End Try
         BackgroundWorker.Dispose()
 

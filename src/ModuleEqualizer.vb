@@ -108,12 +108,12 @@ Module ModuleEqualizer
 
     Public Sub UpdatePreamp(value As Single)
 
-        Dim priamplevalue As Single
+        Dim preampvalue As Single
 
         Try
             ' Same scaling as balance: a setting of 20 gives a DSP volume of 2.0.
-            priamplevalue = value / 100.0F * 10.0F
-            Bass.BASS_ChannelSetAttribute(qstrm, BASSAttribute.BASS_ATTRIB_VOLDSP, priamplevalue)
+            preampvalue = value / 100.0F * 10.0F
+            Bass.BASS_ChannelSetAttribute(qstrm, BASSAttribute.BASS_ATTRIB_VOLDSP, preampvalue)
         Catch
 
         End Try
