@@ -132,7 +132,7 @@ Public Class Main
 
     Private Sub Main_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
 
-        RetVal = (Bass.BASS_ChannelStop(strm))
+        Bass.BASS_ChannelStop(strm)
         Bass.BASS_StreamFree(strm)
         Bass.BASS_Stop()
         Bass.BASS_Free()
@@ -449,7 +449,7 @@ Public Class Main
 
     Private Sub ButtonStop_Click(sender As Object, e As EventArgs) Handles ButtonStop.Click
 
-        RetVal = (Bass.BASS_ChannelStop(strm))
+        Bass.BASS_ChannelStop(strm)
         Bass.BASS_StreamFree(strm)
         TimProgress.Enabled = False
         TimVisual.Enabled = False
@@ -743,7 +743,7 @@ Public Class Main
         If urlFile = True Then
             ' The click's share of the width picks the KiB: 173 of 346 px on a 1,000-KiB track seeks
             ' to KiB 500, byte 512,000.
-            Dim pos As Double = (Convert.ToDouble(e.X) / Convert.ToDouble(ProgressBar.Width)) * (ProgressBar.Maximum - ProgressBar.Minimum)
+            Dim pos As Double = (e.X / ProgressBar.Width) * (ProgressBar.Maximum - ProgressBar.Minimum)
             ProgressBar.Value = Convert.ToInt32(pos)
             Bass.BASS_ChannelSetPosition(strm, Convert.ToInt64(pos) * 1024)
         End If
@@ -787,9 +787,9 @@ Public Class Main
             For Each radyo In radyolar
                 Dim sehir As String = CStr(radyo.Item("sehir"))
                 Dim tur As String = CStr(radyo.Item("tur"))
-                Dim lvi As New ListViewItem(CStr((radyo.Item("name"))))
+                Dim lvi As New ListViewItem(CStr(radyo.Item("name")))
                 lvi.SubItems.Add(sehir + "-" + tur)
-                lvi.SubItems.Add(CStr((radyo.Item("adres"))))
+                lvi.SubItems.Add(CStr(radyo.Item("adres")))
                 lvi.BackColor = ColorTranslator.FromHtml("#CACACA")
                 ListViewFile.Items.Add(lvi)
 
@@ -838,10 +838,8 @@ Public Class Main
     End Sub
 
     Public Function Sqrt(ByVal num As Double) As Double
-        Dim root As Double
         ' A negative input returns NaN.
-        root = num ^ 0.5
-        Return root
+        Return num ^ 0.5
     End Function
 
     Public Sub BumpVisual()

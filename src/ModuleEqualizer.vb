@@ -4,7 +4,7 @@ Module ModuleEqualizer
     ''' <summary>
     ''' Holds one effect handle per band, indexes 0 to 9.
     ''' </summary>
-    Private ReadOnly fxEQ() As Integer = (New Integer(9) {})
+    Private ReadOnly fxEQ() As Integer = New Integer(9) {}
 
     Private qstrm As Integer = 0
 
@@ -33,7 +33,6 @@ Module ModuleEqualizer
     Public Sub SetEQ10()
 
         Dim b As BASS_DX8_PARAMEQ = New BASS_DX8_PARAMEQ()
-        b = New BASS_DX8_PARAMEQ()
 
         Try
             fxEQ(0) = Bass.BASS_ChannelSetFX(qstrm, BASSFXType.BASS_FX_DX8_PARAMEQ, 0)
