@@ -13,7 +13,7 @@ Public Class EqualizerTests
     End Function
 
     <Fact>
-    Public Sub J18_TheWindowOpensClosesAndABandChangesThePlayingStream()
+    Public Sub TheWindowOpensClosesAndABandChangesThePlayingStream()
         Dim form As Main = PlayTones()
         Assert.True(WaitFor(Function() Math.Abs(form.ProgressL.Value - ToneLevel) < 20))
         Dim equalizer As Equalizer = OpenEqualizer(form)
@@ -29,7 +29,7 @@ Public Class EqualizerTests
     End Sub
 
     <Fact>
-    Public Sub J18_TheWindowShowsTheSavedValuesAndTheyApplyToTheNextStream()
+    Public Sub TheWindowShowsTheSavedValuesAndTheyApplyToTheNextStream()
         Player.Settings.eq5 = 10
         Player.Settings.balance = -3
         Player.Settings.preamp = 5
@@ -51,7 +51,7 @@ Public Class EqualizerTests
     End Sub
 
     <Fact>
-    Public Sub J18_ThePresetButtonCyclesThePresetsWithTheirPreamp()
+    Public Sub ThePresetButtonCyclesThePresetsWithTheirPreamp()
         Dim equalizer As Equalizer = OpenEqualizer(OpenMain())
         Dim seen As New List(Of String)
         For i As Integer = 1 To 7
@@ -67,7 +67,7 @@ Public Class EqualizerTests
     End Sub
 
     <Fact>
-    Public Sub J18_ResetAllSetsEverythingFlat()
+    Public Sub ResetAllSetsEverythingFlat()
         Player.Settings.eq3 = 5
         Player.Settings.balance = -4
         Player.Settings.preamp = 15

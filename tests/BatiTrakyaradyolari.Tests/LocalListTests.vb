@@ -11,7 +11,7 @@ Public Class LocalListTests
     End Sub
 
     <Fact>
-    Public Sub J5_FilesFromTheDialogShowTheirTagsOrName()
+    Public Sub FilesFromTheDialogShowTheirTagsOrName()
         Dim form As Main = OpenMain()
         WhenModal(Sub(dialog) ChooseFiles(form.OpenFileDialog, Tagged, Tone), Sub() form.BtnBrowse.PerformClick())
 
@@ -19,7 +19,7 @@ Public Class LocalListTests
     End Sub
 
     <Fact>
-    Public Sub J6_DroppedAudioFilesAreAddedAndOthersLeftOut()
+    Public Sub DroppedAudioFilesAreAddedAndOthersLeftOut()
         Dim text As String = Path.Combine(Audio, "notes.txt")
         IO.File.WriteAllText(text, "not audio")
         Dim form As Main = OpenMain()
@@ -33,7 +33,7 @@ Public Class LocalListTests
     End Sub
 
     <Fact>
-    Public Sub J7_MinusRemovesTheSelectedItemAndStaysInTheList()
+    Public Sub MinusRemovesTheSelectedItemAndStaysInTheList()
         Dim form As Main = OpenLocal(Tone, Tagged, Tone)
         PlayItem(form, 2)
         form.BtnMinus.PerformClick()
@@ -46,7 +46,7 @@ Public Class LocalListTests
     End Sub
 
     <Fact>
-    Public Sub J3_ClearKeepsTheColumnsAndANewListPlays()
+    Public Sub ClearKeepsTheColumnsAndANewListPlays()
         Dim form As Main = OpenLocal(Tone, Tone, Tagged)
         PlayItem(form, 2)
         form.BtnRemove.PerformClick()
@@ -63,7 +63,7 @@ Public Class LocalListTests
     End Sub
 
     <Fact>
-    Public Sub J8_SwitchingSavesTheShownListAndBringsItBack()
+    Public Sub SwitchingSavesTheShownListAndBringsItBack()
         WriteList("radiolist.dat", "Radyo#Şehir-Tür#http://127.0.0.1:9/stream")
         Dim form As Main = OpenLocal(Tone, Tagged)
         form.BtnMinus.PerformClick()

@@ -14,7 +14,7 @@ Public Class PlaybackTests
     End Function
 
     <Fact>
-    Public Sub J9_SelectingAFilePlaysItWithItsTags()
+    Public Sub SelectingAFilePlaysItWithItsTags()
         Dim form As Main = OpenLocal(Tagged)
         PlayItem(form, 0)
 
@@ -24,7 +24,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J9_AFileThatCannotBeOpenedShowsTheErrorAndPlayCanBeTriedAgain()
+    Public Sub AFileThatCannotBeOpenedShowsTheErrorAndPlayCanBeTriedAgain()
         Dim form As Main = OpenLocal(Path.Combine(Audio, "missing.wav"), Tone)
         Dim shown As Boolean = False
         WhenModal(Sub(box)
@@ -43,7 +43,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J10_PlayPauseHoldsAndResumes()
+    Public Sub PlayPauseHoldsAndResumes()
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
         form.ButtonPlayPause.PerformClick()
@@ -59,7 +59,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J11_StopEndsPlayback()
+    Public Sub StopEndsPlayback()
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
         Assert.True(WaitFor(Function() form.ProgressBar.Value > 0))
@@ -75,7 +75,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J12_NextAndPreviousWrapAtBothEnds()
+    Public Sub NextAndPreviousWrapAtBothEnds()
         Dim form As Main = OpenTones(3)
         PlayItem(form, 2)
         form.ButtonNext.PerformClick()
@@ -89,7 +89,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J13_ProgressShowsTheTimesAndMetersAndAClickSeeks()
+    Public Sub ProgressShowsTheTimesAndMetersAndAClickSeeks()
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
         Assert.True(WaitFor(Function() form.ProgressBar.Maximum > 0))
@@ -105,7 +105,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J13_TheLeftMeterShowsTheLeftSide()
+    Public Sub TheLeftMeterShowsTheLeftSide()
         Player.Settings.balance = -10
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
@@ -116,7 +116,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J14_EndOfTrackGoesOnToTheNextAndWraps()
+    Public Sub EndOfTrackGoesOnToTheNextAndWraps()
         Dim form As Main = OpenTones(2)
         PlayItem(form, 1)
         Assert.True(WaitFor(Function() Not form.TimProgress.Enabled, 4))
@@ -126,7 +126,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J14_RepeatPlaysTheTrackAgainAndRandomPicksAnItem()
+    Public Sub RepeatPlaysTheTrackAgainAndRandomPicksAnItem()
         Player.Settings.repeat = True
         Dim form As Main = OpenTones(3)
         PlayItem(form, 1)
@@ -146,7 +146,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J15_RepeatAndRandomToggleAndAreSaved()
+    Public Sub RepeatAndRandomToggleAndAreSaved()
         Dim form As Main = OpenMain()
         form.BtnRepeat.PerformClick()
         form.BtnRandom.PerformClick()
@@ -164,7 +164,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J16_VolumeSetsTheStreamVolumeAndIsSaved()
+    Public Sub VolumeSetsTheStreamVolumeAndIsSaved()
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
         Assert.True(WaitFor(Function() form.ProgressL.Value > ToneLevel - 20))
@@ -177,7 +177,7 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub J17_EachVisualDrawsTheSpectrumAndDoubleClickCyclesThem()
+    Public Sub EachVisualDrawsTheSpectrumAndDoubleClickCyclesThem()
         Dim form As Main = OpenTones(1)
         PlayItem(form, 0)
         ' The saved style 1 draws orange-red bars.

@@ -15,7 +15,7 @@ Public Class RadioTests
     End Function
 
     <Fact>
-    Public Sub J2_TheListIsFetchedInTheBackgroundAndKept()
+    Public Sub TheListIsFetchedInTheBackgroundAndKept()
         Dim url As String = StartStations()
         Player.Settings.startTime = "10.10.2021 10:10:10"
         Dim form As New Main()
@@ -32,7 +32,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J2_TheKeptListServesForSixDaysThenIsFetchedAgain()
+    Public Sub TheKeptListServesForSixDaysThenIsFetchedAgain()
         Dim url As String = StartStations()
         WriteList("radiolist.dat", "Kept#Şehir-Tür#http://127.0.0.1:9/kept")
         Player.Settings.startTime = Date.Now.AddDays(-6).AddHours(1).ToString()
@@ -48,7 +48,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J2_AnAddressThatDoesNotAnswerShowsTheErrorAndTheNextStartFetches()
+    Public Sub AnAddressThatDoesNotAnswerShowsTheErrorAndTheNextStartFetches()
         ' A held port, closed again, refuses the request.
         HoldStations().Stop()
         Player.Settings.startTime = "10.10.2021 10:10:10"
@@ -60,7 +60,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J3_TheXButtonFetchesTheRadioListAgain()
+    Public Sub TheXButtonFetchesTheRadioListAgain()
         Dim url As String = StartStations()
         WriteList("radiolist.dat", "Kept#Şehir-Tür#http://127.0.0.1:9/kept")
         Dim form As Main = OpenMain()
@@ -72,7 +72,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J3_TheXButtonPressedTwiceWaitsForTheFetchAndTheNewListPlays()
+    Public Sub TheXButtonPressedTwiceWaitsForTheFetchAndTheNewListPlays()
         WriteList("radiolist.dat", "A#-#" & Tone, "B#-#" & Tone, "C#-#" & Tone)
         Dim form As Main = OpenMain()
         PlayItem(form, 2)
@@ -100,7 +100,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J4_AddLinkAddsAStationWithItsName()
+    Public Sub AddLinkAddsAStationWithItsName()
         WriteList("radiolist.dat")
         Dim form As Main = OpenMain()
         AddLink(form, "http://127.0.0.1:9/yeni", "Yeni Radyo")
@@ -109,7 +109,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J4_AnEmptyNameUsesTheUrlAndAnEmptyUrlOrCancelAddsNothing()
+    Public Sub AnEmptyNameUsesTheUrlAndAnEmptyUrlOrCancelAddsNothing()
         WriteList("radiolist.dat")
         Dim form As Main = OpenMain()
         AddLink(form, "http://127.0.0.1:9/adsiz", "")
@@ -120,7 +120,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J8_StationsThatArriveAfterASwitchStayOutOfTheLocalList()
+    Public Sub StationsThatArriveAfterASwitchStayOutOfTheLocalList()
         WriteList("tracklist.dat", "A#-#" & Tone)
         Dim held As TcpListener = HoldStations()
         Player.Settings.startTime = "10.10.2021 10:10:10"
@@ -141,7 +141,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub J9_SelectingAStationPlaysItsStream()
+    Public Sub SelectingAStationPlaysItsStream()
         StartStations()
         Player.Settings.startTime = "10.10.2021 10:10:10"
         Dim form As Main = OpenMain()

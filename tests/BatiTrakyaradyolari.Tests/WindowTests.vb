@@ -3,7 +3,7 @@ Public Class WindowTests
     Inherits MainTest
 
     <Fact>
-    Public Sub J1_StartShowsTheSavedStateInTheDigitalFont()
+    Public Sub StartShowsTheSavedStateInTheDigitalFont()
         Player.Settings.setvolume = "40"
         Player.Settings.repeat = True
         Player.Settings.random = False
@@ -21,7 +21,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub J19_CloseStopsAndSavesTheShownList()
+    Public Sub CloseStopsAndSavesTheShownList()
         Dim form As Main = OpenLocal(Tone, Tagged)
         PlayItem(form, 0)
         form.BtnClose.PerformClick()
@@ -31,7 +31,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub J19_DragMovesTheWindow()
+    Public Sub DragMovesTheWindow()
         Dim form As Main = OpenMain()
         Dim start As Point = form.Location
         Cursor.Position = New Point(200, 200)
@@ -43,7 +43,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub J20_SettingsLastFromOneRunToTheNext()
+    Public Sub SettingsLastFromOneRunToTheNext()
         ' A first run, with no saved settings: the user moves to the local list and turns repeat on.
         If Directory.Exists(Path.Combine(Home, "data")) Then Directory.Delete(Path.Combine(Home, "data"), True)
         Player.Settings.Reload()
